@@ -68,7 +68,7 @@ Public Class XCD_Client_Form
                 'Sizing of numericUpDown to coincide with number of images available
                 nudItem.Minimum = 0
                 ' Items are zero-based, so a count of 5 allows indexes 0 to 4.
-                nudItem.Maximum = CType(numOfImages.ToString, Integer) - 1
+                nudItem.Maximum = numOfImages - 1
 
                 'Activation of method buttons after file has been opened
                 btnGetPictureTitle.Enabled = True
