@@ -106,7 +106,7 @@ Public Class XCD_Client_Form
         IntNewHeight = heightFactor * intImageHeight
 
         'Centres the picture vertically and resizes it
-        picCarImage.Top = ((picCarImage.Location.Y + ((picCarImage.Height - IntNewHeight) / 2)))
+        picCarImage.Top = picCarImage.Location.Y + (picCarImage.Height - IntNewHeight) / 2
         picCarImage.Height = IntNewHeight
 
         'Shows the picture
