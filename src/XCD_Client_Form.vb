@@ -96,7 +96,6 @@ Public Class XCD_Client_Form
 
         'Gets a picture from the file and extracts its height and width
         picData = objCar.GetPicture(CType(nudItem.Value, UInt16))
-        IPictureToImage(picData)
         intImageHeight = picData.Height / TwipsPerPixelY
         intImageWidth = picData.Width / TwipsPerPixelX
 
